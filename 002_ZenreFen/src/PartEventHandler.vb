@@ -13,10 +13,10 @@ Public Class PartEventHandler
     ''' Runs when the part is closed, so the event handlers are detached here along with the
     ''' document.
     ''' </summary>
-    Public Function PartDoc_DestroyNotify() As Integer
+    Public Function PartDoc_DestroyNotify() As Integer Handles iPart.DestroyNotify
         DetachEventHandlers()
     End Function
-    Public Function PartDoc_NewSelectionNotify() As Integer
+    Public Function PartDoc_NewSelectionNotify() As Integer Handles iPart.NewSelectionNotify
 
     End Function
 End Class
