@@ -145,8 +145,9 @@ Public Class TelleVex
     End Sub
 
     Private Sub zoom_out_Click(sender As Object, e As EventArgs) Handles zoom_out.MouseClick
-        ' The zoom has no lower or upper limit. From 100, two zoom-out clicks request 80 percent.
-        mInitialZoom -= 10
+        ' The zoom stops at 10 percent, the lowest that OLECMDID_OPTICAL_ZOOM takes. From 100, two
+        ' zoom-out clicks request 80 percent.
+        If mInitialZoom > 10 Then mInitialZoom -= 10
         PerformZoom(mInitialZoom)
 
     End Sub
@@ -183,7 +184,7 @@ Public Class TelleVex
 
     ''' <summary>
     ''' Maximum is set before Value so the range check below compares against the new limit. The bar
-    ''' is shown and hidden again within this one handler.
+    ''' and the waiting label are hidden again once loading ends.
     ''' </summary>
     Private Sub wb1_ProgressChanged(sender As Object, e As WebBrowserProgressChangedEventArgs) Handles wb1.ProgressChanged
         ProgressBar1.Show()
@@ -194,8 +195,10 @@ Public Class TelleVex
         If e.CurrentProgress >= 0 AndAlso e.CurrentProgress <= e.MaximumProgress Then
             ProgressBar1.Value = e.CurrentProgress
         End If
-        ProgressBar1.Hide()
-        aguarde.Visible = False
+        If e.CurrentProgress < 0 OrElse e.CurrentProgress >= e.MaximumProgress Then
+            ProgressBar1.Hide()
+            aguarde.Visible = False
+        End If
     End Sub
     Private Sub zoom_in_Click(sender As Object, e As MouseEventArgs) Handles zoom_in.MouseClick
 
