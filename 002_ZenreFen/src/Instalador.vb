@@ -12,6 +12,7 @@ Public Class Instalador
     Inherits Installer
 
     Private components As IContainer
+    Private mErroRegistro As Exception
 
     Public Sub New()
         MyBase.New()
@@ -45,12 +46,13 @@ Public Class Instalador
     Public Overrides Sub Install(ByVal stateSaver As System.Collections.IDictionary)
         MyBase.Install(stateSaver)
         ' Join blocks Install until registration finishes, so the installer never completes ahead
-        ' of regasm.
+        ' of regasm; a regasm that could not be started then fails the install.
         Dim myThread As New Thread(AddressOf Me.Registra)
         ' Must set the apartment state before the thread has been started  
         myThread.SetApartmentState(ApartmentState.STA)
         myThread.Start()
         myThread.Join()
+        If mErroRegistro IsNot Nothing Then Throw New InstallException(mErroRegistro.Message, mErroRegistro)
     End Sub
     Private Sub Registra()
         ' The instance exists only to reach its assembly; the control library registers before the
@@ -113,8 +115,9 @@ Public Class Instalador
             Next
         Catch ex As Exception
             ' Any exception ends the loop, so later regasm runs are skipped; the message is shown
-            ' and installation goes on.
+            ' and is kept for Install to fail on.
             MsgBox(ex.Message.ToString)
+            mErroRegistro = ex
         End Try
     End Sub
 End Class
