@@ -28,7 +28,6 @@ Public Class TelleVex
     ''' </summary>
     Public Sub PerformZoom(ByVal Value As Integer)
         Try
-            Dim oShell As Object = Nothing
             Dim oWB As Object = wb1.ActiveXInstance
             oWB.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, execOpt.OLECMDEXECOPT_PROMPTUSER, Value, IntPtr.Zero)
         Catch ex As Exception
@@ -121,11 +120,10 @@ Public Class TelleVex
 
 
     Private Sub wb1_Navigated(sender As Object, e As WebBrowserNavigatedEventArgs) Handles wb1.Navigated
-        ' Both texts are upper-cased so the match against the upper-case mErrSnippet ignores case.
+        ' The page text is upper-cased so the match against the upper-case mErrSnippet ignores case.
         ' mErroTag1 does not contain the snippet, so the replacement page does not trigger itself
         ' again.
         Dim tDocText As String = wb1.DocumentText.ToUpper
-        Dim tDocTitle As String = wb1.DocumentTitle.ToUpper
         If tDocText.Contains(mErrSnippet) Then
             wb1.DocumentText = mErroTag1
         End If
@@ -199,13 +197,6 @@ Public Class TelleVex
             ProgressBar1.Hide()
             aguarde.Visible = False
         End If
-    End Sub
-    Private Sub zoom_in_Click(sender As Object, e As MouseEventArgs) Handles zoom_in.MouseClick
-
-    End Sub
-
-    Private Sub zoom_out_Click(sender As Object, e As MouseEventArgs) Handles zoom_out.MouseClick
-
     End Sub
 
     Private Sub team_viewer_Click(sender As Object, e As EventArgs) Handles team_viewer.Click
