@@ -41,13 +41,13 @@ Public Class TelleVex
     Public Titulo As String = ""
     Public Sobre As String = ""
     Private mEmail As String = "mailto:suporte@exemplo.example?subject=SolidWorks"
-    Private mErroTag1 As String = "<Title>Erro de Navegação</Title><body><font face=""verdana"">Não foi possível conectar aos servidores da Exemplo. Por favor verifique com seu departamento de TI se o site exemplo.example tem acesso liberado, em caso de dúvida entre em contato com nosso Suporte.<br /><br />51 5550-0100<br /><a href=""mailto:suporte@exemplo.example?Subject=Suporte SolidWorks"">Suporte@exemplo.example</a>.</body>"
-    Private mErroTag2 As String = "<Title>Erro de Navegação</Title><body>"
-    Private mErroTag3 As String = "Não foi possível conectar aos servidores da Exemplo. Por favor verifique com seu departamento de TI se o site exemplo.example tem acesso liberado, em caso de dúvida entre em contato com nosso Suporte.<br /><br />51 5550-0100<br /><a href=""mailto:suporte@exemplo.example?Subject=Suporte SolidWorks"">Suporte@exemplo.example</a></body>"
+    Private mErroTag As String = "<Title>Erro de Navegação</Title><body><font face=""verdana"">Não foi possível conectar aos servidores da Exemplo. Por favor verifique com seu departamento de TI se o site exemplo.example tem acesso liberado, em caso de dúvida entre em contato com nosso Suporte.<br /><br />51 5550-0100<br /><a href=""mailto:suporte@exemplo.example?Subject=Suporte SolidWorks"">Suporte@exemplo.example</a>.</body>"
+    Private mErroTagInicio As String = "<Title>Erro de Navegação</Title><body>"
+    Private mErroTagFim As String = "Não foi possível conectar aos servidores da Exemplo. Por favor verifique com seu departamento de TI se o site exemplo.example tem acesso liberado, em caso de dúvida entre em contato com nosso Suporte.<br /><br />51 5550-0100<br /><a href=""mailto:suporte@exemplo.example?Subject=Suporte SolidWorks"">Suporte@exemplo.example</a></body>"
     Private mErroTagIE As String = "<Title>Erro</Title><body><font face=""verdana"">A versão do Internet Explorer não é compatível com este suplemento. Por favor instale a versão 11.</font></body>"
 
     Private mErrSnippet As String = "HREF=""NEWERRORPAGETEMPLATE.CSS"""
-    Private mInitialZoom As Integer = 100
+    Private mZoom As Integer = 100
     Private mTempoTip As Integer = 2000
 
     Private Sub TelleVex_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -66,7 +66,7 @@ Public Class TelleVex
         Catch ex As Exception
             ' A load failure is reported inside the browser, with the exception text between the
             ' two error-page fragments.
-            wb1.DocumentText = mErroTag2 & ex.Message & mErroTag3
+            wb1.DocumentText = mErroTagInicio & ex.Message & mErroTagFim
         End Try
 
     End Sub
@@ -86,7 +86,7 @@ Public Class TelleVex
             'Esconde barra de progresso
             ProgressBar1.Hide()
         Catch ex As Exception
-            wb1.DocumentText = mErroTag2 & ex.Message & mErroTag3
+            wb1.DocumentText = mErroTagInicio & ex.Message & mErroTagFim
         End Try
     End Sub
 
@@ -121,11 +121,11 @@ Public Class TelleVex
 
     Private Sub wb1_Navigated(sender As Object, e As WebBrowserNavigatedEventArgs) Handles wb1.Navigated
         ' The page text is upper-cased so the match against the upper-case mErrSnippet ignores case.
-        ' mErroTag1 does not contain the snippet, so the replacement page does not trigger itself
+        ' mErroTag does not contain the snippet, so the replacement page does not trigger itself
         ' again.
         Dim tDocText As String = wb1.DocumentText.ToUpper
         If tDocText.Contains(mErrSnippet) Then
-            wb1.DocumentText = mErroTag1
+            wb1.DocumentText = mErroTag
         End If
     End Sub
 
@@ -133,7 +133,7 @@ Public Class TelleVex
         Try
             wb1.Navigate(UrlHome)
         Catch ex As Exception
-            wb1.DocumentText = mErroTag2 & ex.Message & mErroTag3
+            wb1.DocumentText = mErroTagInicio & ex.Message & mErroTagFim
         End Try
     End Sub
 
@@ -145,8 +145,8 @@ Public Class TelleVex
     Private Sub zoom_out_Click(sender As Object, e As EventArgs) Handles zoom_out.MouseClick
         ' The zoom stops at 10 percent, the lowest that OLECMDID_OPTICAL_ZOOM takes. From 100, two
         ' zoom-out clicks request 80 percent.
-        If mInitialZoom > 10 Then mInitialZoom -= 10
-        PerformZoom(mInitialZoom)
+        If mZoom > 10 Then mZoom -= 10
+        PerformZoom(mZoom)
 
     End Sub
 
@@ -161,8 +161,8 @@ Public Class TelleVex
     End Sub
 
     Private Sub zoom_in_Click(sender As Object, e As EventArgs) Handles zoom_in.MouseClick
-        mInitialZoom += 10
-        PerformZoom(mInitialZoom)
+        mZoom += 10
+        PerformZoom(mZoom)
     End Sub
 
     Private Sub about_MouseHover(sender As Object, e As EventArgs) Handles about.MouseHover
