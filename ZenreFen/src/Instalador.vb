@@ -55,10 +55,8 @@ Public Class Instalador
         If mErroRegistro IsNot Nothing Then Throw New InstallException(mErroRegistro.Message, mErroRegistro)
     End Sub
     Private Sub Registra()
-        ' The instance exists only to reach its assembly; the control library registers before the
-        ' add-in.
-        Dim w As New TelleVex.TelleVex
-        RegAsm(w.GetType.Assembly, "/codebase")
+        ' The control library registers before the add-in.
+        RegAsm(GetType(TelleVex.TelleVex).Assembly, "/codebase")
 
         RegAsm(Me.GetType.Assembly, "/codebase")
     End Sub
@@ -66,8 +64,7 @@ Public Class Instalador
     Private Sub desRegistra()
         ' Unregisters in reverse order, add-in first; /s suppresses regasm's success output.
         RegAsm(Me.GetType.Assembly, "/u/s")
-        Dim w As New TelleVex.TelleVex
-        RegAsm(w.GetType.Assembly, "/u/s")
+        RegAsm(GetType(TelleVex.TelleVex).Assembly, "/u/s")
     End Sub
     Public Overrides Sub Uninstall(ByVal savedState As System.Collections.IDictionary)
         MyBase.Uninstall(savedState)
@@ -90,7 +87,7 @@ Public Class Instalador
         possibleRegasmLocations.Add(runtimeDirectory & "\Framework64\" & _
             System.Runtime.InteropServices.RuntimeEnvironment.GetSystemVersion() & "\regasm.exe")
 
-        Dim assemblyLocations As String = pAssy.Location
+        Dim assemblyLocation As String = pAssy.Location
         Try
             For Each regasmLocation As String In possibleRegasmLocations
                 ' Registers once per bitness; a missing folder, as Framework64 on 32-bit Windows,
@@ -106,7 +103,7 @@ Public Class Instalador
                     regasmStartInfo.FileName = regasmLocation
                     ' Quoted so an assembly path with spaces stays one argument.
                     regasmStartInfo.Arguments = _
-                        String.Format("""{0}"" {1}", assemblyLocations, parameters)
+                        String.Format("""{0}"" {1}", assemblyLocation, parameters)
 
 
                     registerProcess.Start()
@@ -116,7 +113,7 @@ Public Class Instalador
         Catch ex As Exception
             ' Any exception ends the loop, so later regasm runs are skipped; the message is shown
             ' and is kept for Install to fail on.
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
             mErroRegistro = ex
         End Try
     End Sub
